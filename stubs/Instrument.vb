@@ -202,6 +202,7 @@ Namespace Agilent.AgilentU8903x.Interop
         Private Sub ArbTones(ByVal g As Signal, ByVal frequency As Double, ByVal s As Settings)
             Dim n As Integer = s.ArbTable.Length
             g.Dc = s.ArbOffset
+            If n = 0 Then Return
             For k As Integer = 0 To n \ 2
                 Dim re As Double = 0, im As Double = 0
                 For i As Integer = 0 To n - 1

@@ -51,3 +51,11 @@ Friend Module Ui
         Return texts
     End Function
 End Module
+
+Friend Module Instrument
+    ' Takes a reading through the instrument's own analyzer: Function 1 (Voltage after reset) or 2.
+    Friend Function Reading(ByVal d As AgilentU8903x, ByVal channel As String, Optional ByVal fetch As AgilentU8903xFetchScalarFunctionEnum = AgilentU8903xFetchScalarFunctionEnum.AgilentU8903xFetchScalarFunctionAnalogAnalyzerFunction1) As Double
+        d.AnalogAnalyzer.Measurement.Initiate(channel)
+        Return d.AnalogAnalyzer.Measurement.Fetch(fetch, channel)(0)
+    End Function
+End Module
