@@ -58,4 +58,13 @@ Friend Module Instrument
         d.AnalogAnalyzer.Measurement.Initiate(channel)
         Return d.AnalogAnalyzer.Measurement.Fetch(fetch, channel)(0)
     End Function
+
+    ' What the stand-in holds where no driver member reads it back, by a path of field names.
+    Friend Function Held(ByVal d As AgilentU8903x, ByVal ParamArray path() As Object) As Object
+        Dim value As Object = GetType(AgilentU8903x).GetField("Instr", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+        For Each name As Object In New Object() {"S"}.Concat(path)
+            value = If(TypeOf value Is System.Collections.IDictionary, value(name), value.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(value))
+        Next
+        Return value
+    End Function
 End Module
