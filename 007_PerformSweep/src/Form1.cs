@@ -77,6 +77,10 @@ namespace PerformSweep
 		#endregion
 		private System.ComponentModel.Container components = null;
 		#endregion
+		/// <summary>
+		/// Stays null until Open Session, so a button clicked before it shows its error in a message box.
+		/// </summary>
+		private AgilentU8903x Driver = null;
 
 		#region # フォーム要素を管理するためのメソッド #
 		#region # コンストラクタ #
@@ -108,6 +112,13 @@ namespace PerformSweep
             SweepModeComboBox.SelectedIndex = 0;
 		}
 		#endregion
+		#region # Main #
+		[STAThread]
+		static void Main()
+		{
+			Application.Run(new Form1());
+		}
+		#endregion
 		#region # 使用後処理 #
 		/// <summary>
 		/// 使用されているリソースに後処理を実行します。
@@ -137,6 +148,140 @@ namespace PerformSweep
 			// close events, so nothing registered on FormClosing runs, and an open instrument
 			// session is not closed here.
 			Environment.Exit(1);
+		}
+		#endregion
+		#region # Open Session #
+		private void OpenSessionButton_Click(object sender, System.EventArgs e)
+		{
+			Driver = new AgilentU8903xClass();
+			try
+			{
+				// Resource name, ID query (off), reset (on) and the option string.
+				Driver.Initialize(ResourceNameTextBox.Text, false, true, DriverSetupTextBox.Text);
+			}
+			catch (Exception ex)
+			{
+				MessageBox.Show(ex.Message, "Error Message");
+			}
+		}
+		#endregion
+		#region # Close Session #
+		private void CloseSessionButton_Click(object sender, System.EventArgs e)
+		{
+			try
+			{
+				Driver.Close();
+			}
+			catch (Exception ex)
+			{
+				MessageBox.Show(ex.Message, "Error Message");
+			}
+		}
+		#endregion
+		#region # Get Identity #
+		private void GetIdentityButton_Click(object sender, System.EventArgs e)
+		{
+			try
+			{
+				InstrManufacturerTextBox.Text = Driver.Identity.InstrumentManufacturer;
+				SupportedInstrModelTextBox.Text = Driver.Identity.SupportedInstrumentModels;
+				DescriptionTextBox.Text = Driver.Identity.Description;
+			}
+			catch (Exception ex)
+			{
+				MessageBox.Show(ex.Message, "Error Message");
+			}
+		}
+		#endregion
+		#region # Apply Generator Setting #
+		private void GeneratorButton_Click(object sender, System.EventArgs e)
+		{
+			try
+			{
+				AgilentU8903xAnalogGeneratorWaveformEnum waveformType = (AgilentU8903xAnalogGeneratorWaveformEnum)WaveformTypeComboBox.SelectedItem;
+				AgilentU8903xAnalogGeneratorVoltageUnitEnum unit = (AgilentU8903xAnalogGeneratorVoltageUnitEnum)UnitComboBox.SelectedItem;
+				string channel = ChannelNumericUpDown.Value.ToString();
+
+				Driver.AnalogGenerator.WaveformConfig.set_WaveformType(channel, waveformType);
+				Driver.AnalogGenerator.WaveformConfig.ConfigureVoltage(channel, Convert.ToDouble(AmplitudeNumericUpDown.Value), unit);
+			}
+			catch (Exception ex)
+			{
+				MessageBox.Show(ex.Message, "Error Message");
+			}
+		}
+		#endregion
+		#region # Apply Sweep Setting #
+		private void SweepSettingButton_Click(object sender, System.EventArgs e)
+		{
+			try
+			{
+				AgilentU8903xSweepModeEnum mode = (AgilentU8903xSweepModeEnum)SweepModeComboBox.SelectedItem;
+				AgilentU8903xSweepParamEnum param = (AgilentU8903xSweepParamEnum)SweepParamComboBox.SelectedItem;
+				AgilentU8903xSweepSpacingEnum spacing = (AgilentU8903xSweepSpacingEnum)SpacingComboBox.SelectedItem;
+				string channel = ChannelNumericUpDown.Value.ToString();
+
+				Driver.Sweep.set_SweepMode(channel, mode);
+				Driver.Sweep.set_SweepParam(channel, param);
+				Driver.Sweep.set_Spacing(channel, spacing);
+				Driver.Sweep.set_DwellTime(channel, Convert.ToInt32(DwellTimeNumericUpDown.Value));
+				// Linear spacing adds the step from start to stop; log spacing multiplies by it.
+				Driver.Sweep.set_Start(channel, Convert.ToDouble(StartPointNumericUpDown.Value));
+				Driver.Sweep.set_Stop(channel, Convert.ToDouble(StopPointNumericUpDown.Value));
+				Driver.Sweep.set_Step(channel, Convert.ToDouble(StepSizeNumericUpDown.Value));
+			}
+			catch (Exception ex)
+			{
+				MessageBox.Show(ex.Message, "Error Message");
+			}
+		}
+		#endregion
+		#region # Apply Measurement Setting #
+		private void MeasSettingButton_Click(object sender, System.EventArgs e)
+		{
+			try
+			{
+				// Measurement time is set for the whole instrument, Function 2 for the channel.
+				Driver.AnalogAnalyzer.Measurement.MeasurementTime = (AgilentU8903xAnalogAnalyzerMeasurementTimeEnum)MeasTimeComboBox.SelectedItem;
+				Driver.AnalogAnalyzer.Measurement.set_Function2(ChannelNumericUpDown.Value.ToString(), (AgilentU8903xAnalogAnalyzerMeasurementFunction2Enum)Func2ComboBox.SelectedItem);
+			}
+			catch (Exception ex)
+			{
+				MessageBox.Show(ex.Message, "Error Message");
+			}
+		}
+		#endregion
+		#region # Start Sweep #
+		private void StartSweepButton_Click(object sender, System.EventArgs e)
+		{
+			try
+			{
+				string channel = ChannelNumericUpDown.Value.ToString();
+				Driver.Sweep.StartSweep(channel);
+				// Polls every 500 ms until the sweep has finished; the form does not respond meanwhile.
+				int opcValue = -1;
+				while (opcValue != 0)
+				{
+					opcValue = Driver.Status.Register(AgilentU8903xStatusRegisterEnum.AgilentU8903xStatusRegisterESR, (AgilentU8903xStatusSubRegisterEnum)0);
+					System.Threading.Thread.Sleep(500);
+				}
+
+				int totalPoints = Driver.Sweep.get_TotalPoints(channel);
+				double[] sourcePoints = new double[totalPoints];
+				double[] measurementResult = new double[totalPoints];
+				Driver.Sweep.GetSweepResult(sourcePoints, measurementResult);
+
+				PerformSweepCustomPoints.SweepResult[] result = new PerformSweepCustomPoints.SweepResult[totalPoints];
+				for (int i = 0; i < totalPoints; i++)
+				{
+					result[i] = new PerformSweepCustomPoints.SweepResult(sourcePoints[i], measurementResult[i]);
+				}
+				SweepResultDataGrid.DataSource = result;
+			}
+			catch (Exception ex)
+			{
+				MessageBox.Show(ex.Message, "Error Message");
+			}
 		}
 		#endregion
 		#endregion
