@@ -4,10 +4,6 @@ Imports Category = Agilent.AgilentU8903x.Interop.AgilentU8903xFilterCategoryEnum
 
 ' Part 005 (analog analyzer) and part 004 (custom filter), each through its own form.
 Public Class AnalyzerTests
-    Private Shared Sub Choose(ByVal f As Form, ByVal box As String, ByVal item As Object)
-        Find(Of ComboBox)(f, box).SelectedItem = item
-    End Sub
-
     Private Shared Function Shows(ByVal f As Form, ByVal button As String, ByVal box As String) As Double
         Assert.Empty(Dialogs(Sub() Click(f, button)))
         Return CDbl(Find(Of TextBox)(f, box).Text)
@@ -92,9 +88,11 @@ Public Class AnalyzerTests
     Public Sub DisableAllFilterTurnsTheThreeFiltersOff()
         Using f As Form005 = Opened(Of Form005)()
             Dim filter As AgilentU8903xAnalogAnalyzerFilter = Driver(f).AnalogAnalyzer.Filter
-            For Each box As String In {"LPFComboBox", "HPFComboBox", "WeightingComboBox"}
+            For Each box As String In {"LPFComboBox", "WeightingComboBox"}
                 Find(Of ComboBox)(f, box).SelectedIndex = 1
             Next
+            ' A filter whose box stays on its first entry is turned off by the instrument alone.
+            filter.HighPassFilter("1") = AgilentU8903xAnalogAnalyzerHPFEnum.AgilentU8903xAnalogAnalyzerHPFEnum400Hz
             Assert.Empty(Dialogs(Sub() Click(f, "DisableAllFilterButton")))
             Assert.Equal({0, 0, 0}, {CInt(filter.LowPassFilter("1")), CInt(filter.HighPassFilter("1")), CInt(filter.WeightingFilter("1"))})
             For Each box As String In {"LPFComboBox", "HPFComboBox", "WeightingComboBox"}

@@ -6,10 +6,6 @@ Imports Mode = Agilent.AgilentU8903x.Interop.AgilentU8903xAnalogAnalyzerGraphAna
 Public Class GraphTests
     Private Shared ReadOnly Fundamental As Double = 10 / Math.Sqrt(101)
 
-    Private Shared Sub Choose(ByVal f As Form, ByVal box As String, ByVal item As Object)
-        Find(Of ComboBox)(f, box).SelectedItem = item
-    End Sub
-
     <Fact>
     Public Sub ApplySendsTheMonitorSettingAndTheDisplayCommand()
         Using f As Form002 = Opened(Of Form002)()

@@ -3,10 +3,6 @@ Imports Func2 = Agilent.AgilentU8903x.Interop.AgilentU8903xAnalogAnalyzerMeasure
 
 ' Part 003 (custom-points sweep) through its own form.
 Public Class SweepTests
-    Private Shared Sub Choose(ByVal f As Form, ByVal box As String, ByVal item As Object)
-        Find(Of ComboBox)(f, box).SelectedItem = item
-    End Sub
-
     Private Shared Sub Download(ByVal f As Form, ByVal ParamArray lines() As String)
         Find(Of RichTextBox)(f, "DownloadSweepPointsRichTextBox").Text = String.Join(Chr(10), lines)
         Click(f, "DownloadSweepPointsbutton")

@@ -20,6 +20,10 @@ Friend Module Ui
         Find(Of Button)(f, name).PerformClick()
     End Sub
 
+    Friend Sub Choose(ByVal f As Form, ByVal box As String, ByVal item As Object)
+        Find(Of ComboBox)(f, box).SelectedItem = item
+    End Sub
+
     Friend Function Driver(ByVal f As Form) As AgilentU8903x
         Return f.GetType().GetField("Driver", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
     End Function
@@ -50,13 +54,11 @@ Friend Module Ui
         End Try
         Return texts
     End Function
-End Module
 
-Friend Module Instrument
-    ' Takes a reading through the instrument's own analyzer: Function 1 (Voltage after reset) or 2.
-    Friend Function Reading(ByVal d As AgilentU8903x, ByVal channel As String, Optional ByVal fetch As AgilentU8903xFetchScalarFunctionEnum = AgilentU8903xFetchScalarFunctionEnum.AgilentU8903xFetchScalarFunctionAnalogAnalyzerFunction1) As Double
+    ' Takes a Function 1 reading (Voltage after reset) through the instrument's own analyzer.
+    Friend Function Reading(ByVal d As AgilentU8903x, ByVal channel As String) As Double
         d.AnalogAnalyzer.Measurement.Initiate(channel)
-        Return d.AnalogAnalyzer.Measurement.Fetch(fetch, channel)(0)
+        Return d.AnalogAnalyzer.Measurement.Fetch(AgilentU8903xFetchScalarFunctionEnum.AgilentU8903xFetchScalarFunctionAnalogAnalyzerFunction1, channel)(0)
     End Function
 
     ' What the stand-in holds where no driver member reads it back, by a path of field names.
