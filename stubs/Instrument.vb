@@ -245,7 +245,7 @@ Namespace Agilent.AgilentU8903x.Interop
         End Function
 
         ' V rms of the tones at k times the fundamental.
-        Friend Function Harmonic(ByVal g As Signal, ByVal k As Integer) As Double
+        Friend Function Harmonic(ByVal g As Signal, ByVal k As Double) As Double
             Dim f As Double = Fundamental(g)
             Return Math.Sqrt(g.Tones.Where(Function(t) Math.Abs(t(0) - k * f) <= 0.000001 * f).Sum(Function(t) t(1) * t(1)))
         End Function
@@ -253,8 +253,8 @@ Namespace Agilent.AgilentU8903x.Interop
         ' Harmonics 2..n of the fundamental over the fundamental, as a ratio.
         Friend Function Thd(ByVal g As Signal) As Double
             Dim f As Double = Fundamental(g)
-            Dim distortion As Double = g.Tones.Where(Function(t) Math.Round(t(0) / f) >= 2 AndAlso Math.Abs(t(0) - Math.Round(t(0) / f) * f) <= 0.000001 * f).Sum(Function(t) t(1) * t(1))
-            Return Math.Sqrt(distortion) / Harmonic(g, 1)
+            Dim orders As IEnumerable(Of Double) = g.Tones.Select(Function(t) Math.Round(t(0) / f)).Where(Function(k) k >= 2).Distinct()
+            Return Math.Sqrt(orders.Sum(Function(k) Harmonic(g, k) ^ 2)) / Harmonic(g, 1)
         End Function
 
         ' Noise and distortion over the whole AC signal, as a ratio.
