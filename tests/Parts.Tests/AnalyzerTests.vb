@@ -124,7 +124,7 @@ Public Class AnalyzerTests
     Public Sub EachButtonSetsItsCustomFilterOnceOneOfItsCategoryIsDownloaded()
         Using f As Form004 = Opened(Of Form004)()
             Dim filter As AgilentU8903xAnalogAnalyzerFilter = Driver(f).AnalogAnalyzer.Filter
-            Find(Of NumericUpDown)(f, "ChannelNumericUpDown").Value = 2
+            SetValue(f, "ChannelNumericUpDown", 2)
             Dim buttons As New Dictionary(Of Category, String) From {
                 {Category.AgilentU8903xFilterCategoryLowPass, "CustomLPFButton"},
                 {Category.AgilentU8903xFilterCategoryHighPass, "CustomHPFButton"},

@@ -5,10 +5,6 @@ Imports Unit = Agilent.AgilentU8903x.Interop.AgilentU8903xAnalogGeneratorVoltage
 
 ' Part 006 (analog generator) and part 001 (arbitrary waveform), each through its own form.
 Public Class GeneratorTests
-    Private Shared Sub SetValue(ByVal f As Form, ByVal box As String, ByVal value As Decimal)
-        Find(Of NumericUpDown)(f, box).Value = value
-    End Sub
-
     ' The labels of the value boxes that are shown.
     Private Shared Function Layout(ByVal f As Form) As String
         Dim shown As New List(Of String)

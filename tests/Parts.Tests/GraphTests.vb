@@ -13,7 +13,7 @@ Public Class GraphTests
             Choose(f, "AnalysisModeComboBox", Mode.AgilentU8903xAnalogAnalyzerGraphAnalysisModeSpectrum)
             Choose(f, "WindowComboBox", AgilentU8903xAnalogAnalyzerGraphFFTWindowEnum.AgilentU8903xAnalogAnalyzerGraphFFTWindowFlatTop)
             Choose(f, "TrgSourceComboBox", AgilentU8903xAnalogAnalyzerGraphTriggerSourceEnum.AgilentU8903xAnalogAnalyzerGraphTriggerSourceExternal)
-            Find(Of NumericUpDown)(f, "WaveformPointsNumericUpDown").Value = 128
+            SetValue(f, "WaveformPointsNumericUpDown", 128)
             Assert.Empty(Dialogs(Sub() Click(f, "MonitorSettingButton")))
             Assert.Equal(Mode.AgilentU8903xAnalogAnalyzerGraphAnalysisModeSpectrum, graph.AnalysisMode)
             Assert.Equal(128, graph.WaveformPointCount)
@@ -46,7 +46,7 @@ Public Class GraphTests
     <Fact>
     Public Sub HarmonicResultFillsTheTableWithTheCountAsked()
         Using f As Form002 = Opened(Of Form002)()
-            Find(Of NumericUpDown)(f, "HarmonicCountNumericUpDown").Value = 4
+            SetValue(f, "HarmonicCountNumericUpDown", 4)
             Assert.Empty(Dialogs(Sub() Click(f, "HarmonicResultButton")))
             Dim rows As GraphAnalysis.HarmonicResult() = Find(Of DataGrid)(f, "HarmonicpResultDataGrid").DataSource
             Assert.Equal({1000.0, 2000.0, 3000.0, 4000.0}, rows.Select(Function(r) r.Frequency))
@@ -72,9 +72,9 @@ Public Class GraphTests
     <Fact>
     Public Sub FetchListsTheAppliedPointCountOfCapturedSamples()
         Using f As Form002 = Opened(Of Form002)()
-            Find(Of NumericUpDown)(f, "WaveformPointsNumericUpDown").Value = 100
+            SetValue(f, "WaveformPointsNumericUpDown", 100)
             Click(f, "MonitorSettingButton")
-            Find(Of NumericUpDown)(f, "WaveformPointsNumericUpDown").Value = 50
+            SetValue(f, "WaveformPointsNumericUpDown", 50)
             Assert.Empty(Dialogs(Sub() Click(f, "FetchResultButton")))
             Dim lines As String() = Find(Of RichTextBox)(f, "FetchResultRichTextBox").Text.Split(Chr(10))
             Assert.Equal(100, lines.Length)

@@ -13,7 +13,7 @@ Public Class SweepTests
         Using f As Form003 = Opened(Of Form003)()
             Choose(f, "WaveformTypeComboBox", AgilentU8903xAnalogGeneratorWaveformEnum.AgilentU8903xAnalogGeneratorWaveformSDTone1)
             Choose(f, "UnitComboBox", AgilentU8903xAnalogGeneratorVoltageUnitEnum.AgilentU8903xAnalogGeneratorVoltageUnitVpk)
-            Find(Of NumericUpDown)(f, "AmplitudeNumericUpDown").Value = 3
+            SetValue(f, "AmplitudeNumericUpDown", 3)
             Assert.Empty(Dialogs(Sub() Click(f, "GeneratorButton")))
             Assert.Equal(AgilentU8903xAnalogGeneratorWaveformEnum.AgilentU8903xAnalogGeneratorWaveformSDTone1, Driver(f).AnalogGenerator.WaveformConfig.WaveformType("1"))
             Assert.Equal(3 / Math.Sqrt(2), Reading(Driver(f), "1"), 6)
@@ -36,7 +36,7 @@ Public Class SweepTests
             Dim sweep As AgilentU8903xSweep = Driver(f).Sweep
             Choose(f, "SweepParamComboBox", AgilentU8903xSweepParamEnum.AgilentU8903xSweepParamAmplitude)
             Choose(f, "SpacingComboBox", AgilentU8903xSweepSpacingEnum.AgilentU8903xSweepSpacingLog)
-            Find(Of NumericUpDown)(f, "DwellTimeNumericUpDown").Value = 40
+            SetValue(f, "DwellTimeNumericUpDown", 40)
             Choose(f, "MeasTimeComboBox", AgilentU8903xAnalogAnalyzerMeasurementTimeEnum.AgilentU8903xAnalogAnalyzerMeasurementTimeSlow)
             Choose(f, "Func2ComboBox", Func2.AgilentU8903xAnalogAnalyzerMeasurementFunction2SINAD)
             Assert.Empty(Dialogs(Sub()

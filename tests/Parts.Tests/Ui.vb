@@ -20,6 +20,10 @@ Friend Module Ui
         Find(Of Button)(f, name).PerformClick()
     End Sub
 
+    Friend Sub SetValue(ByVal f As Form, ByVal box As String, ByVal value As Decimal)
+        Find(Of NumericUpDown)(f, box).Value = value
+    End Sub
+
     Friend Sub Choose(ByVal f As Form, ByVal box As String, ByVal item As Object)
         Find(Of ComboBox)(f, box).SelectedItem = item
     End Sub
