@@ -145,10 +145,12 @@ Public Class AnalyzerTests
     End Sub
 
     <Fact>
-    Public Sub EmptyDataBoxIsRefusedAndNothingIsSent()
+    Public Sub EmptyOrNonNumericDataIsRefusedAndNothingIsSent()
         Using f As Form004 = Opened(Of Form004)()
             Find(Of TextBox)(f, "DataPointsTextBox").Text = ""
             Assert.Equal({"Total Points of data must greater than 1."}, Dialogs(Sub() Click(f, "DownloadArbButton")))
+            Find(Of TextBox)(f, "DataPointsTextBox").Lines = {"3.5", "half"}
+            Assert.Single(Dialogs(Sub() Click(f, "DownloadArbButton")))
             Assert.Empty(Held(Driver(f), "ArbFilters"))
         End Using
     End Sub

@@ -143,10 +143,13 @@ Public Class GeneratorTests
     End Sub
 
     <Fact>
-    Public Sub FewerThan32LinesAreRefusedAndNothingIsSent()
+    Public Sub ShortOrNonNumericDataIsRefusedAndNothingIsSent()
         Using f As Form001 = Opened(Of Form001)()
-            Find(Of TextBoxBase)(f, "dataPointsTextBox").Lines = Enumerable.Repeat("0.5", 31).ToArray()
+            Dim box As TextBoxBase = Find(Of TextBoxBase)(f, "dataPointsTextBox")
+            box.Lines = Enumerable.Repeat("0.5", 31).ToArray()
             Assert.Equal({"Total Points of data must greater than 32."}, Dialogs(Sub() Click(f, "DownloadArbButton")))
+            box.Lines = box.Lines.Concat({"half"}).ToArray()
+            Assert.Single(Dialogs(Sub() Click(f, "DownloadArbButton")))
             Click(f, "SetToChannelButton")
             Driver(f).AnalogAnalyzer.Configuration.Coupling("1") = AgilentU8903xAnalogAnalyzerCouplingEnum.AgilentU8903xAnalogAnalyzerCouplingDC
             Assert.Equal(0.0, Reading(Driver(f), "1"))

@@ -135,16 +135,16 @@ Public Class Form1
         Dim strBuf As String
         strBuf = ""
 
-        For i = 0 To nLen - 1
-            strBuf = dataPointsTextBox.Lines.GetValue(i).ToString
-
-            If strBuf <> "" Then
-                ' Parsed with the current culture's decimal separator.
-                fData(i) = Convert.ToSingle(strBuf)
-            End If
-        Next i
-
         Try
+            For i = 0 To nLen - 1
+                strBuf = dataPointsTextBox.Lines.GetValue(i).ToString
+
+                If strBuf <> "" Then
+                    ' Parsed with the current culture's decimal separator.
+                    fData(i) = Convert.ToSingle(strBuf)
+                End If
+            Next i
+
             Driver.AnalogGenerator.WaveformConfig.DownloadArbWaveform(Convert.ToDouble(VPeakNumericUpDown.Value), Convert.ToDouble(DcOffsetNumericUpDown.Value), fData)
         Catch Ex As System.Exception
             System.Windows.Forms.MessageBox.Show(Ex.Message, "Error Message")

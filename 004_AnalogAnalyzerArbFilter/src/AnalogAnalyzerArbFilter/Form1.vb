@@ -86,17 +86,17 @@ Namespace AnalogAnalyzerArbFilter.AnalogAnalyzerArbFilter
             sDataPoints = ""
 
             Dim i As Integer
-            For i = 0 To CountLines - 1
-                sDataPoints = DataPointsTextBox.Lines.GetValue(i).ToString
-                ' Blank lines are not parsed and stay 0 in the array, so they still count as
-                ' points: "3.5", "", "2.3" sends {3.5, 0, 2.3}.
-                If sDataPoints <> "" Then
-                    ' Parsing uses the current culture's decimal separator.
-                    dDataPoints(i) = Convert.ToSingle(sDataPoints)
-                End If
-            Next i
-
             Try
+                For i = 0 To CountLines - 1
+                    sDataPoints = DataPointsTextBox.Lines.GetValue(i).ToString
+                    ' Blank lines are not parsed and stay 0 in the array, so they still count as
+                    ' points: "3.5", "", "2.3" sends {3.5, 0, 2.3}.
+                    If sDataPoints <> "" Then
+                        ' Parsing uses the current culture's decimal separator.
+                        dDataPoints(i) = Convert.ToSingle(sDataPoints)
+                    End If
+                Next i
+
                 ' The section and group delay up-downs keep the default 0 to 100 range.
                 Driver.AnalogAnalyzer.Filter.DownloadArbFilter(CType(CategoryComboBox.SelectedItem, AgilentU8903xFilterCategoryEnum), Convert.ToInt32(SectionNumericUpDown.Value), Convert.ToInt32(GroupDelayNumericUpDown.Value), dDataPoints)
             Catch ex As Exception
