@@ -91,9 +91,7 @@ namespace AnalogGeneratorArbWaveform
 		// exit the application
 		private void ExitButton_Click(object sender, System.EventArgs e)
 		{
-			// Exits the whole process with code 1 at once, so Dispose and FormClosing handlers do
-			// not run and any open driver session is left to the process teardown.
-			Environment.Exit(1);
+			Application.Exit();
 		}
 	}
 }

@@ -103,9 +103,7 @@ namespace GraphAnalysis
 
 		private void ExitButton_Click(object sender, System.EventArgs e)
 		{
-			// Environment.Exit ends the process at once with exit code 1, without running the
-			// normal form closing sequence.
-			System.Environment.Exit(1);
+			Application.Exit();
 		}
 	}
 }

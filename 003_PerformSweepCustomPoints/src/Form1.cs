@@ -104,11 +104,7 @@ namespace PerformSweepCustomPoints
 
         private void ExitButton_Click(object sender, System.EventArgs e)
         {
-            // Environment.Exit ends the process at once with code 1, so a calling script sees a
-            // nonzero result even on a normal exit. Dispose and the usual form closing path are
-            // skipped, so anything that needs cleanup, such as an open instrument session, has to
-            // be handled before this point.
-            Environment.Exit(1);
+            Application.Exit();
         }
    }
 }

@@ -90,7 +90,7 @@ namespace AnalogAnalyzerArbFilter
 		{
 
 			// Exit the program.
-			Module.exit(1);
+			Application.Exit();
 		}
 	}
 }

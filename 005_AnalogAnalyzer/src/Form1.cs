@@ -708,14 +708,11 @@ namespace AnalogAnalyzer
 		}
 		#endregion		
 		/// <summary>
-		/// The Exit button ends the whole process rather than closing the form.
+		/// The Exit button closes the forms and ends the program.
 		/// </summary>
 		private void ExitButton_Click(object sender, System.EventArgs e)
 		{
-			// Environment.Exit stops the process at once with exit code 1, so FormClosing, Dispose
-			// and any session-closing code are not run. The process may end with a driver session
-			// still open.
-			Environment.Exit(1);
+			Application.Exit();
 		}
 	}
 }

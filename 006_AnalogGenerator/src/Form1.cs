@@ -65,11 +65,10 @@ namespace AnalogGenerator
   
     #region ButtonEvents
     /// <summary>
-    /// Environment.Exit ends the whole process at once with exit code 1, so FormClosing handlers
-    /// and this form's Dispose do not run on this path.
+    /// Application.Exit closes the forms, so FormClosing handlers and this form's Dispose run.
     /// </summary>
     private void ExitButton_Click(object sender, System.EventArgs e) {
-      Environment.Exit(1);
+      Application.Exit();
     }
     #endregion
 	}
