@@ -21,6 +21,12 @@ Namespace Agilent.AgilentU8903x.Interop
         Public Sub Close()
             Instr.Close()
         End Sub
+
+        Public ReadOnly Property Initialized As Boolean
+            Get
+                Return Instr.State = "open"
+            End Get
+        End Property
     End Class
 
     Public Class AgilentU8903xClass

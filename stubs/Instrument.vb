@@ -5,7 +5,7 @@ Namespace Agilent.AgilentU8903x.Interop
 
     Friend Class Instrument
         Friend Const Models As String = "U8903A,U8903B,U8903C"
-        Private State As String = "never opened"
+        Friend State As String = "never opened"
         Friend Simulate As Boolean
         Friend S As Settings
 
@@ -44,7 +44,7 @@ Namespace Agilent.AgilentU8903x.Interop
             State = "closed"
         End Sub
 
-        ' Every call goes through here: refused before Initialize and after Close.
+        ' Every call but Initialized goes through here: refused before Initialize and after Close.
         Friend Function Check() As Settings
             If State = "never opened" Then Throw New InvalidOperationException("No session: call Initialize first.")
             If State = "closed" Then Throw New InvalidOperationException("The session is closed.")

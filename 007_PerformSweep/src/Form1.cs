@@ -144,15 +144,14 @@ namespace PerformSweep
 		#region # Exitボタンが押されたときの動作 #
 		private void ExitButton_Click(object sender, System.EventArgs e)
 		{
-			// Environment.Exit ends the process at once with exit code 1, skipping the normal form
-			// close events, so nothing registered on FormClosing runs, and an open instrument
-			// session is not closed here.
-			Environment.Exit(1);
+			if (Driver != null && Driver.Initialized) Driver.Close();
+			Application.Exit();
 		}
 		#endregion
 		#region # Open Session #
 		private void OpenSessionButton_Click(object sender, System.EventArgs e)
 		{
+			if (Driver != null && Driver.Initialized) Driver.Close();
 			Driver = new AgilentU8903xClass();
 			try
 			{

@@ -29,6 +29,7 @@ Public Class Form1
 
 
     Private Sub OpenSessionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
         Driver = New Interop.AgilentU8903xClass()
         Try
             ' IVI Initialize skips the ID query and resets the instrument to its defaults.
@@ -57,6 +58,7 @@ Public Class Form1
     End Sub
 
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
         System.Windows.Forms.Application.Exit()
     End Sub
 

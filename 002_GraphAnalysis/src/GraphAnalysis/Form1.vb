@@ -33,6 +33,7 @@ Namespace GraphAnalysis.GraphAnalysis
         End Sub
 
         Private Sub OpenSessionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+            If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
             ' Create a new driver instance
             Driver = New AgilentU8903x()
 
@@ -74,6 +75,7 @@ Namespace GraphAnalysis.GraphAnalysis
         End Sub
 
         Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+            If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
             Application.Exit()
         End Sub
 

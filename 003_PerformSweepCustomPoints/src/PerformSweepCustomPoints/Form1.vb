@@ -32,6 +32,7 @@ Namespace PerformSweepCustomPoints.PerformSweepCustomPoints
 		Private Sub  OpenSessionButton_Click ( sender As Object ,  e As EventArgs )
 			' Driver stays Nothing until Open runs, so other buttons clicked first show an error
 			' message.
+			If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
 			Driver = New AgilentU8903xClass
 			Try
 				' The IVI arguments are resource name, ID query (off), reset (on) and the option
@@ -64,6 +65,7 @@ Namespace PerformSweepCustomPoints.PerformSweepCustomPoints
 
 
 		Private Sub ExitButton_Click(sender As Object, e As EventArgs)
+			If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
 			Application.Exit
 		End Sub
 

@@ -36,6 +36,7 @@ Namespace AnalogAnalyzerArbFilter.AnalogAnalyzerArbFilter
         End Sub
 
         Private Sub OpenSessionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+            If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
             Driver = New AgilentU8903x
             Try
                 ' This performs no ID query, resets the instrument and passes the setup text as
@@ -67,6 +68,7 @@ Namespace AnalogAnalyzerArbFilter.AnalogAnalyzerArbFilter
 
 
         Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+            If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
             Windows.Forms.Application.Exit()
         End Sub
 

@@ -61,6 +61,7 @@ Public Class Form1
 #Region "IVI Session Management"
 
     Private Sub OpenSessionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
         ' Driver is replaced before Initialize runs, so after a failed open it refers to an object
         ' whose Initialize threw.
         Driver = New AgilentU8903x()
@@ -93,6 +94,7 @@ Public Class Form1
     End Sub
 
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
         Application.Exit()
     End Sub
 

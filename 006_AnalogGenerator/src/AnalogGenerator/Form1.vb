@@ -61,6 +61,7 @@ Public Class Form1
     '* Purpose: Open session
     '*****************************************************************************
     Private Sub OpenSessionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
         'Instantitate the U8903x Analog Generator object
         Driver = New AgilentU8903x()
         ' Driver is replaced before Initialize runs, so it is not Nothing even when Initialize
@@ -110,7 +111,7 @@ Public Class Form1
     '* Parameters: None
     '*****************************************************************************
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' Driver.Close is only called from Close Session, never on exit.
+        If Driver IsNot Nothing AndAlso Driver.Initialized Then Driver.Close()
         Application.Exit()
     End Sub
 
