@@ -69,11 +69,11 @@ Public Class Form1
         Try
             'Initialize the instrument driver
             Driver.Initialize(Me.ResourceNameTextBox.Text, False, True, Me.DriverSetupTextBox.Text)
-        Catch error_Renamed As System.Exception
+        Catch ex As System.Exception
             ' Initialize is called with ID query off and reset on, so the instrument starts from
             ' its defaults. The values in the controls may then not match the instrument until
             ' each one is changed again.
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
@@ -86,8 +86,8 @@ Public Class Form1
         Try
             'Close instrument driver
             Driver.Close()
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
@@ -101,8 +101,8 @@ Public Class Form1
             SupportedInstrModelTextBox.Text = Driver.Identity.SupportedInstrumentModels
             DescriptionTextBox.Text = Driver.Identity.Description
 
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
@@ -133,8 +133,8 @@ Public Class Form1
             ' amplitude handler makes the same call, so changing either control resends both.
             Driver.AnalogGenerator.WaveformConfig.ConfigureVoltage(ChannelTextBox.Text, _
               Convert.ToDouble(AmplitudeNumericUpDown.Value), unit)
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
 
     End Sub
@@ -331,8 +331,8 @@ Public Class Form1
                     WaveformComboBox.SelectedIndex = 0
             End Select
 
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
@@ -384,8 +384,8 @@ Public Class Form1
                     ' That handler also writes to the driver.
                     WaveformComboBox.SelectedIndex = 0
             End Select
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
 
     End Sub
@@ -441,8 +441,8 @@ Public Class Form1
                     WaveformComboBox.SelectedIndex = 0
             End Select
 
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
@@ -462,8 +462,8 @@ Public Class Form1
             ' different level once the unit changes.
             Driver.AnalogGenerator.WaveformConfig.ConfigureVoltage(ChannelTextBox.Text, _
               Convert.ToDouble(AmplitudeNumericUpDown.Value), unit)
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
@@ -479,8 +479,8 @@ Public Class Form1
             ' negative offset.
             Driver.AnalogGenerator.WaveformConfig.DCOffset(ChannelTextBox.Text) = _
               Convert.ToDouble(DCOffsetNumericUpDown.Value)
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
@@ -529,8 +529,8 @@ Public Class Form1
                     WaveformComboBox.SelectedIndex = 0
             End Select
 
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
@@ -554,8 +554,8 @@ Public Class Form1
                     OutputButton.Text = "Output ON"
             End Select
 
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
@@ -572,8 +572,8 @@ Public Class Form1
 
         Try
             Driver.AnalogGenerator.Output.Impedance(ChannelTextBox.Text) = impedance
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
@@ -591,8 +591,8 @@ Public Class Form1
             ' Output type and impedance are each sent only when their own combo box changes. A
             ' newly opened session keeps whatever the reset left until then.
             Driver.AnalogGenerator.Output.Type(ChannelTextBox.Text) = outputType
-        Catch error_Renamed As System.Exception
-            MessageBox.Show(error_Renamed.Message, "Error Message")
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "Error Message")
         End Try
     End Sub
 
