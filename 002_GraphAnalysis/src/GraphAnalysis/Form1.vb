@@ -106,9 +106,7 @@ Namespace GraphAnalysis.GraphAnalysis
                     ' the driver. A simulated session skips it because no instrument is attached.
                     Dim myIO As IMessage = Driver.System.DirectIO
                     Dim myFormatIO As IFormattedIO488 = CType(myIO, IFormattedIO488)
-                    Dim SPADCommand As String = ""
-                    SPADCommand = "DISPLAY:VIEW GGRAPH"
-                    myFormatIO.WriteString(SPADCommand, True)
+                    myFormatIO.WriteString("DISPLAY:VIEW GGRAPH", True)
                 End If
             Catch excep As Exception
                 MessageBox.Show(excep.Message, "Error Message")

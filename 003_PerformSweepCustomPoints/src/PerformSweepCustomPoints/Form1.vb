@@ -145,7 +145,7 @@ Namespace PerformSweepCustomPoints.PerformSweepCustomPoints
 				Dim result( totalPoints - 1 ) As SweepResult
 				Dim y As Integer
 				For y = 0 To totalPoints - 1
-					result(y) = New SweepResult(CType(SourceVoltage ( y ),Double), CType(MeasurementResult ( y ),Double))
+					result(y) = New SweepResult(SourceVoltage(y), MeasurementResult(y))
 				Next y	
 				SweepResultDataGrid.DataSource = result
 
