@@ -35,7 +35,7 @@ namespace AnalogGeneratorArbWaveform
 		private System.Windows.Forms.NumericUpDown DcOffsetNumericUpDown;
 		private System.Windows.Forms.ComboBox OutputTypeComboBox;
 		private System.Windows.Forms.ComboBox ImpedanceComboBox;
-		private System.Windows.Forms.Label Freq2Label;
+		private System.Windows.Forms.Label DcOffsetLabel;
 		private System.Windows.Forms.Label OutputTypeLabel;
 		private System.Windows.Forms.Label ImpedanceLabel;
 		private System.Windows.Forms.Button SetToChannelButton;

@@ -37,7 +37,7 @@ namespace PerformSweepCustomPoints
         private System.Windows.Forms.Label AmplitudeLabel;
         private System.Windows.Forms.Label UnitLabel;
         private System.Windows.Forms.ComboBox WaveformTypeComboBox;
-        private System.Windows.Forms.Label CategoryLabel;
+        private System.Windows.Forms.Label WaveformTypeLabel;
         private System.Windows.Forms.Button OpenSessionButton;
         private System.Windows.Forms.TextBox ResourceNameTextBox;
 		private System.Windows.Forms.TextBox DriverSetupTextBox;

@@ -26,7 +26,7 @@ namespace PerformSweep
 			this.ChannelLabel = new System.Windows.Forms.Label();
 			this.ChannelNumericUpDown = new System.Windows.Forms.NumericUpDown();
 			this.groupBox3 = new System.Windows.Forms.GroupBox();
-			this.CategoryLabel = new System.Windows.Forms.Label();
+			this.WaveformTypeLabel = new System.Windows.Forms.Label();
 			this.WaveformTypeComboBox = new System.Windows.Forms.ComboBox();
 			this.AmplitudeLabel = new System.Windows.Forms.Label();
 			this.AmplitudeNumericUpDown = new System.Windows.Forms.NumericUpDown();
@@ -199,7 +199,7 @@ namespace PerformSweep
 			// 
 			// groupBox3
 			// 
-			this.groupBox3.Controls.Add(this.CategoryLabel);
+			this.groupBox3.Controls.Add(this.WaveformTypeLabel);
 			this.groupBox3.Controls.Add(this.WaveformTypeComboBox);
 			this.groupBox3.Controls.Add(this.AmplitudeLabel);
 			this.groupBox3.Controls.Add(this.AmplitudeNumericUpDown);
@@ -212,13 +212,13 @@ namespace PerformSweep
 			this.groupBox3.Size = new System.Drawing.Size(336, 120);
 			this.groupBox3.Text = "Generator Setting";
 			// 
-			// CategoryLabel
+			// WaveformTypeLabel
 			// 
-			this.CategoryLabel.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25F);
-			this.CategoryLabel.Location = new System.Drawing.Point(8, 32);
-			this.CategoryLabel.Name = "CategoryLabel";
-			this.CategoryLabel.Size = new System.Drawing.Size(128, 16);
-			this.CategoryLabel.Text = "Waveform Type";
+			this.WaveformTypeLabel.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25F);
+			this.WaveformTypeLabel.Location = new System.Drawing.Point(8, 32);
+			this.WaveformTypeLabel.Name = "WaveformTypeLabel";
+			this.WaveformTypeLabel.Size = new System.Drawing.Size(128, 16);
+			this.WaveformTypeLabel.Text = "Waveform Type";
 			// 
 			// WaveformTypeComboBox
 			// 

@@ -46,7 +46,7 @@ namespace PerformSweep
 		private System.Windows.Forms.Label AmplitudeLabel;
 		private System.Windows.Forms.Label UnitLabel;
 		private System.Windows.Forms.ComboBox WaveformTypeComboBox;
-		private System.Windows.Forms.Label CategoryLabel;
+		private System.Windows.Forms.Label WaveformTypeLabel;
 		private System.Windows.Forms.DataGrid SweepResultDataGrid;
 		private System.Windows.Forms.GroupBox groupBox2;
 		private System.Windows.Forms.ComboBox MeasTimeComboBox;

@@ -20,7 +20,7 @@ Partial Class Form1
     Private OutputTypeComboBox As System.Windows.Forms.ComboBox
     Private ImpedanceComboBox As System.Windows.Forms.ComboBox
     Private OutputButton As System.Windows.Forms.Button
-    Private Freq2Label As System.Windows.Forms.Label
+    Private DcOffsetLabel As System.Windows.Forms.Label
     Private OutputTypeLabel As System.Windows.Forms.Label
     Private ImpedanceLabel As System.Windows.Forms.Label
     Private label1 As System.Windows.Forms.Label
@@ -75,7 +75,7 @@ Partial Class Form1
         Me.ImpedanceComboBox = New System.Windows.Forms.ComboBox
         Me.OutputButton = New System.Windows.Forms.Button
         Me.VPeakLabel = New System.Windows.Forms.Label
-        Me.Freq2Label = New System.Windows.Forms.Label
+        Me.DcOffsetLabel = New System.Windows.Forms.Label
         Me.OutputTypeLabel = New System.Windows.Forms.Label
         Me.ImpedanceLabel = New System.Windows.Forms.Label
         Me.label1 = New System.Windows.Forms.Label
@@ -263,13 +263,13 @@ Partial Class Form1
         Me.VPeakLabel.TabIndex = 10
         Me.VPeakLabel.Text = "Vpeak"
         '
-        'Freq2Label
+        'DcOffsetLabel
         '
-        Me.Freq2Label.Location = New System.Drawing.Point(168, 168)
-        Me.Freq2Label.Name = "Freq2Label"
-        Me.Freq2Label.Size = New System.Drawing.Size(128, 16)
-        Me.Freq2Label.TabIndex = 10
-        Me.Freq2Label.Text = "DC Offset"
+        Me.DcOffsetLabel.Location = New System.Drawing.Point(168, 168)
+        Me.DcOffsetLabel.Name = "DcOffsetLabel"
+        Me.DcOffsetLabel.Size = New System.Drawing.Size(128, 16)
+        Me.DcOffsetLabel.TabIndex = 10
+        Me.DcOffsetLabel.Text = "DC Offset"
         '
         'OutputTypeLabel
         '
@@ -389,7 +389,7 @@ Partial Class Form1
         Me.Controls.Add(Me.DcOffsetNumericUpDown)
         Me.Controls.Add(Me.OutputTypeComboBox)
         Me.Controls.Add(Me.ImpedanceComboBox)
-        Me.Controls.Add(Me.Freq2Label)
+        Me.Controls.Add(Me.DcOffsetLabel)
         Me.Controls.Add(Me.OutputTypeLabel)
         Me.Controls.Add(Me.ImpedanceLabel)
         Me.Controls.Add(Me.SetToChannelButton)

@@ -20,7 +20,7 @@ Namespace PerformSweepCustomPoints.PerformSweepCustomPoints
 		Private label1 As System.Windows.Forms.Label
 		Private components As System.ComponentModel.Container = Nothing
 		Private ChannelNumericUpDown As System.Windows.Forms.NumericUpDown
-		Private CategoryLabel As System.Windows.Forms.Label
+		Private WaveformTypeLabel As System.Windows.Forms.Label
 		Private richTextBox2 As System.Windows.Forms.RichTextBox
 		Private AmplitudeNumericUpDown As System.Windows.Forms.NumericUpDown
 		Private AmplitudeLabel As System.Windows.Forms.Label
@@ -86,7 +86,7 @@ Namespace PerformSweepCustomPoints.PerformSweepCustomPoints
 			Me.ChannelNumericUpDown = New System.Windows.Forms.NumericUpDown
 			Me.PointsLabel = New System.Windows.Forms.Label
 			Me.WaveformTypeComboBox = New System.Windows.Forms.ComboBox
-			Me.CategoryLabel = New System.Windows.Forms.Label
+			Me.WaveformTypeLabel = New System.Windows.Forms.Label
 			Me.MeasSettingButton = New System.Windows.Forms.Button
 			Me.StartSweepButton = New System.Windows.Forms.Button
 			Me.richTextBox2 = New System.Windows.Forms.RichTextBox
@@ -323,14 +323,14 @@ Namespace PerformSweepCustomPoints.PerformSweepCustomPoints
 			Me.WaveformTypeComboBox.Size = New System.Drawing.Size(320, 21)
 			Me.WaveformTypeComboBox.TabIndex = 16
 			' 
-			' CategoryLabel
+			' WaveformTypeLabel
 			' 
-			Me.CategoryLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-			Me.CategoryLabel.Location = New System.Drawing.Point(8, 32)
-			Me.CategoryLabel.Name = "CategoryLabel"
-			Me.CategoryLabel.Size = New System.Drawing.Size(128, 16)
-			Me.CategoryLabel.TabIndex = 10
-			Me.CategoryLabel.Text = "Waveform Type"
+			Me.WaveformTypeLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+			Me.WaveformTypeLabel.Location = New System.Drawing.Point(8, 32)
+			Me.WaveformTypeLabel.Name = "WaveformTypeLabel"
+			Me.WaveformTypeLabel.Size = New System.Drawing.Size(128, 16)
+			Me.WaveformTypeLabel.TabIndex = 10
+			Me.WaveformTypeLabel.Text = "Waveform Type"
 			' 
 			' MeasSettingButton
 			' 
@@ -523,7 +523,7 @@ Namespace PerformSweepCustomPoints.PerformSweepCustomPoints
 			Me.groupBox3.Controls.Add(Me.AmplitudeLabel)
 			Me.groupBox3.Controls.Add(Me.UnitLabel)
 			Me.groupBox3.Controls.Add(Me.WaveformTypeComboBox)
-			Me.groupBox3.Controls.Add(Me.CategoryLabel)
+			Me.groupBox3.Controls.Add(Me.WaveformTypeLabel)
 			Me.groupBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 			Me.groupBox3.Location = New System.Drawing.Point(56, 160)
 			Me.groupBox3.Name = "groupBox3"
